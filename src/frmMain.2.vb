@@ -458,7 +458,7 @@ Partial Public Class frmMain
         x.Name = "lblCardSheetClose"
         ' The Close label is created hidden.
         x.Visible = False
-        AddHandler x.Click, AddressOf lblCardSheet_Close_Click
+        AddHandler x.Click, AddressOf CloseCardSheet
 
         y.Controls.Add(x)
 
@@ -549,7 +549,7 @@ Partial Public Class frmMain
                         iPerson = iPerson + 1
                         x.Name = "lblCardSheetP" & iPerson
                 End Select
-                AddHandler x.Click, AddressOf lblCardSheet_Click
+                AddHandler x.Click, AddressOf CardSheetClickOnCardName
                 y.Controls.Add(x)
 
                 Dim chk As New System.Windows.Forms.CheckBox

@@ -348,7 +348,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X1_Y21").Left
         p.Width = Me.Controls("BOARD_X1_Y21").Width * 7
         p.Height = Me.Controls("BOARD_X1_Y21").Height * 5
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -359,7 +359,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X10_Y20").Left
         p.Width = Me.Controls("BOARD_X10_Y20").Width * 8
         p.Height = Me.Controls("BOARD_X10_Y20").Height * 6
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -370,7 +370,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X10_Y1").Left
         p.Width = Me.Controls("BOARD_X10_Y1").Width * 7
         p.Height = Me.Controls("BOARD_X10_Y1").Height * 7
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -381,7 +381,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X18_Y9").Left
         p.Width = Me.Controls("BOARD_X18_Y9").Width * 8
         p.Height = Me.Controls("BOARD_X18_Y9").Height * 8
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -392,7 +392,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X20_Y19").Left
         p.Width = Me.Controls("BOARD_X20_Y19").Width * 6
         p.Height = Me.Controls("BOARD_X20_Y19").Height * 7
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -403,7 +403,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X1_Y7").Left
         p.Width = Me.Controls("BOARD_X1_Y7").Width * 7
         p.Height = Me.Controls("BOARD_X1_Y7").Height * 5
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -414,7 +414,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X1_Y14").Left
         p.Width = Me.Controls("BOARD_X1_Y14").Width * 7
         p.Height = Me.Controls("BOARD_X1_Y14").Height * 5
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -425,7 +425,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X19_Y1").Left
         p.Width = Me.Controls("BOARD_X19_Y1").Width * 7
         p.Height = Me.Controls("BOARD_X19_Y1").Height * 6
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -436,7 +436,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X1_Y1").Left
         p.Width = Me.Controls("BOARD_X1_Y1").Width * 7
         p.Height = Me.Controls("BOARD_X1_Y1").Height * 4
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         p = New PictureBox
@@ -447,7 +447,7 @@ Partial Public Class frmMain
         p.Left = Me.Controls("BOARD_X10_Y10").Left
         p.Width = Me.Controls("BOARD_X10_Y10").Width * 6
         p.Height = Me.Controls("BOARD_X10_Y10").Height * 8
-        AddHandler p.Click, AddressOf PictureBoxClick
+        AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
         Dim lbl3 As New Label
