@@ -113,3 +113,9 @@ Module Game
         SetField(f, "blnPlayerIsMoving", True)
     End Sub
 End Module
+
+Module GameTimer
+    Function Timer1(f As frmMain) As Timer
+        Return CType(GetType(frmMain).GetProperty("Timer1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), Timer)
+    End Function
+End Module
