@@ -231,6 +231,8 @@ Partial Public Class frmMain
             dr("X") = 0
             dr("Y") = 0
             dr("Location") = LOCATION_GAME_BOARD
+            ' Timer1_Tick adds one to this count on a blocked step, so it must start as a number.
+            dr("StuckMoves") = 0
         Next
 
     End Sub
