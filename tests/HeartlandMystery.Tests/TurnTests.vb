@@ -82,12 +82,18 @@ Public Class TurnTests
         f.Close()
     End Sub
 
-    <Fact>
-    Sub AtAPassagePlaceAPersonMovesToItsOtherEndAndMayGuess()
+    ''' <summary>Player 1's turn begins in the given place.</summary>
+    Private Shared Function TurnAt(location As String) As frmMain
         Dim f = Board(TwoPersons, Others)
-        Player(f, 1)("Location") = "Briar Ridge"
+        Player(f, 1)("Location") = location
         SetField(f, "intCurrentPlayer", 0)
         CallMethod(f, "NextTurn")
+        Return f
+    End Function
+
+    <Fact>
+    Sub AtAPassagePlaceAPersonMovesToItsOtherEndAndMayGuess()
+        Dim f = TurnAt("Briar Ridge")
         Assert.True(Ctl(f, "ActionRoll").Visible)
         Assert.False(Ctl(f, "btnDiceRoll").Visible)
         Assert.Equal("Move to the Heartland Ranch House", Ctl(f, "ActionWarp").Text)
@@ -102,10 +108,7 @@ Public Class TurnTests
 
     <Fact>
     Sub AtAPassagePlaceAPersonMayRollTheDiceInstead()
-        Dim f = Board(TwoPersons, Others)
-        Player(f, 1)("Location") = "The Barn"
-        SetField(f, "intCurrentPlayer", 0)
-        CallMethod(f, "NextTurn")
+        Dim f = TurnAt("The Barn")
         Assert.Equal("Move to the Loft", Ctl(f, "ActionWarp").Text)
         Click(Ctl(f, "ActionRoll"))
         Assert.False(Ctl(f, "ActionWarp").Visible)
