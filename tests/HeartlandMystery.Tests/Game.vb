@@ -34,6 +34,10 @@ Module Game
         GetType(frmMain).GetField(name, ALL).SetValue(f, value)
     End Sub
 
+    Function Timer1(f As frmMain) As Timer
+        Return CType(GetType(frmMain).GetProperty("Timer1", ALL).GetValue(f), Timer)
+    End Function
+
     Function CallMethod(f As frmMain, name As String, ParamArray args() As Object) As Object
         Return GetType(frmMain).GetMethod(name, ALL).Invoke(f, args)
     End Function
@@ -112,10 +116,4 @@ Module Game
         SetField(f, "intPlayerDiceRoll", roll)
         SetField(f, "blnPlayerIsMoving", True)
     End Sub
-End Module
-
-Module GameTimer
-    Function Timer1(f As frmMain) As Timer
-        Return CType(GetType(frmMain).GetProperty("Timer1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), Timer)
-    End Function
 End Module
