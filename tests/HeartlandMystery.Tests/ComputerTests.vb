@@ -98,6 +98,22 @@ Public Class ComputerTests
     End Sub
 
     <Fact>
+    Sub AComputerInAPlaceWhoseDoorIsTakenForfeitsItsTurnAndKeepsNoTarget()
+        Dim f = Board({"Amy"}, {"Lou", "Tim", "Ty", "Jack"})
+        Player(f, 2)("Location") = "The Loft"
+        Player(f, 1)("X") = 7 : Player(f, 1)("Y") = 5
+        SetField(f, "intCurrentPlayer", 2)
+        SetField(f, "intComputerMovePhase", 2)
+        CallMethod(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+        Assert.Contains("blocked in a room and will forfeit their turn", Ctl(f, "lblComputerMove").Text)
+        Assert.Equal(3, GetField(f, "intComputerMovePhase"))
+        Assert.Equal("The Loft", Player(f, 2)("Location"))
+        Assert.True(IsDBNull(Player(f, 2)("Target")))
+        Assert.Equal(0, GetField(f, "intMoveOutOfLocationX"))
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub ClosingTheWindowEndsTheWaitForAPersonToShowACard()
         Dim f = Board({"Amy"}, {"Lou", "Tim", "Ty", "Jack"})
         BesidePlayer1sPlace(f)
