@@ -517,7 +517,7 @@ Partial Public Class frmMain
 
                 ' Any row on the target square blocks the move unless its Type is 3, and that
                 ' includes the mover's own row, so clicking one's own square is refused.
-                RollableDR = tblP.Select("X = " & MoveToX & " AND Y = " & MoveToY & " AND Type <> " & 3)
+                RollableDR = tblP.Select("X = " & MoveToX & " AND Y = " & MoveToY & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING)
                 If RollableDR.Length > 0 Then
                     Beep()
                     Exit Sub

@@ -333,7 +333,7 @@ Partial Public Class frmMain
                 Timer1.Enabled = False
                 ' Only players whose Type is not 3, in player-number order. Index j maps to
                 ' CG1..CG5, so at most five others fit.
-                row2 = tblP.Select("Type <> '3' AND PlayerNumber <> " & intCurrentPlayer, "PlayerNumber")
+                row2 = tblP.Select("Type <> " & PLAYER_TYPE_NOT_PLAYING & " AND PlayerNumber <> " & intCurrentPlayer, "PlayerNumber")
                 For j = 0 To row2.Length - 1
 
                     Select Case j
@@ -351,7 +351,7 @@ Partial Public Class frmMain
                             cg = CG5
                     End Select
 
-                    If row2(j)("Type") = 1 Then
+                    If row2(j)("Type") = PLAYER_TYPE_HUMAN Then
                         lblPersonShowCard.Text = "Player " & row2(j)("PlayerNumber") & ", do you have a card to show?"
 
                         lblPersonShowCard.Visible = True
@@ -419,7 +419,7 @@ Partial Public Class frmMain
                         cg.Visible = True
                     End If
 
-                    If row2(j)("Type") = 2 Then
+                    If row2(j)("Type") = PLAYER_TYPE_COMPUTER Then
                         ' Shows the earlier result labels before the pause, so previous answers
                         ' are visible while this player "thinks".
                         If (j > 0) And (CG1.Visible = False) Then CG1.Visible = True

@@ -13,7 +13,7 @@ Partial Public Class frmMain
         Dim curPlayer As Label
         ' Rows of Type 3 take no part in play. Sorting by PlayerNumber makes lblPlayer1 to
         ' lblPlayer6 follow player-number order.
-        Dim curDataRows() As DataRow = tblP.Select("Type <> " & 3, "PlayerNumber") 'store data row
+        Dim curDataRows() As DataRow = tblP.Select("Type <> " & PLAYER_TYPE_NOT_PLAYING, "PlayerNumber") 'store data row
         For intCounter = 0 To curDataRows.Length - 1
             Select Case intCounter
                 Case 0
@@ -36,7 +36,7 @@ Partial Public Class frmMain
             curPlayer.Text = curDataRows(intCounter)("CardName") 'change each player label according to name
             ' Type 1 rows are the ones counted as human players in lblContinue_Click, so only they
             ' get their PlayerName appended.
-            If curDataRows(intCounter)("Type") = 1 Then curPlayer.Text &= " / " & curDataRows(intCounter)("PlayerName")
+            If curDataRows(intCounter)("Type") = PLAYER_TYPE_HUMAN Then curPlayer.Text &= " / " & curDataRows(intCounter)("PlayerName")
             'place each pawn at its starting position
             Select Case curDataRows(intCounter)("CardName")
                 Case "Amy"
@@ -367,7 +367,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         lblContinue.Visible = False
-        Dim dtrow() As DataRow = tblP.Select("Type=" & 1)
+        Dim dtrow() As DataRow = tblP.Select("Type=" & PLAYER_TYPE_HUMAN)
         Dim intHumanPlayers As Integer = dtrow.Length
         Dim curDataRows() As DataRow
         Dim curDataRow As DataRow
@@ -375,7 +375,7 @@ Partial Public Class frmMain
         If Not (blnFinalGuess) Then
             ' Every other non-Type-3 player responds, in player-number order. PlayerIsOut is not
             ' filtered here, so players already out are still asked.
-            curDataRows = tblP.Select("Type<>" & 3 & " AND PlayerNumber <> " & intCurrentPlayer, "PlayerNumber")
+            curDataRows = tblP.Select("Type<>" & PLAYER_TYPE_NOT_PLAYING & " AND PlayerNumber <> " & intCurrentPlayer, "PlayerNumber")
             For intRowCounter As Integer = 0 To curDataRows.Length - 1
                 Select Case intRowCounter
                     Case 0
@@ -392,10 +392,10 @@ Partial Public Class frmMain
                     Case Else
                         lblDisplay = CG5
                 End Select
-                If curDataRows(intRowCounter)("Type") = 1 Then
+                If curDataRows(intRowCounter)("Type") = PLAYER_TYPE_HUMAN Then
                     lblDisplay.Text = "Player " & curDataRows(intRowCounter)("PlayerNumber") & ", show Player " & intCurrentPlayer & " a card if you have one."
                 End If
-                If curDataRows(intRowCounter)("Type") = 2 Then
+                If curDataRows(intRowCounter)("Type") = PLAYER_TYPE_COMPUTER Then
                     Dim intCardsShown As Integer = 0
                     ' This text stays only if no matching card is found. Only the first match is
                     ' displayed, and later matches are just counted.
@@ -474,7 +474,7 @@ Partial Public Class frmMain
                         lblPlayer6.ForeColor = Color.Gray
                 End Select
                 ' When no non-Type-3 player remains in, the game ends with screen 3 and End.
-                curDataRows = tblP.Select("Type<>" & 3 & " and PlayerIsOut=false")
+                curDataRows = tblP.Select("Type<>" & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false")
                 If curDataRows.Length = 0 Then
                     ShowFinalScreen(3)
                     End

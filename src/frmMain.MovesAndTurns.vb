@@ -266,7 +266,7 @@ Partial Public Class frmMain
         With tblP
             ' Type 3 rows never get a turn, and neither do players marked out. Sorting by
             ' PlayerNumber makes row 0 the nearest player after the current one.
-            foundrow = CType(tblP.Select("PlayerNumber>" & intCurrentPlayer & " AND Type <> " & 3 & " and PlayerIsOut=false", "PlayerNumber"), DataRow())
+            foundrow = CType(tblP.Select("PlayerNumber>" & intCurrentPlayer & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false", "PlayerNumber"), DataRow())
             If foundrow.Length > 0 Then
                 intAutoincrement = CInt(foundrow(0).Item("PlayerNumber"))
             End If
@@ -275,7 +275,7 @@ Partial Public Class frmMain
             ' If no other player is active, the current player keeps the turn. This relies on
             ' player numbers starting at 1.
             If intAutoincrement = 0 Then
-                foundrow = CType(tblP.Select("PlayerNumber<" & intCurrentPlayer & " AND Type <> " & 3 & " and PlayerIsOut=false", "PlayerNumber"), DataRow())
+                foundrow = CType(tblP.Select("PlayerNumber<" & intCurrentPlayer & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false", "PlayerNumber"), DataRow())
                 If foundrow.Length > 0 Then
                     intAutoincrement = CInt(foundrow(0).Item("PlayerNumber"))
                 End If
@@ -287,7 +287,7 @@ Partial Public Class frmMain
             foundrow = tblP.Select("PlayerNumber=" & intCurrentPlayer)
             If foundrow.Length > 0 Then
                 ' Only Type 2 players are driven by the timer. Any other type waits for clicks.
-                If foundrow(0).Item("Type") = 2 Then
+                If foundrow(0).Item("Type") = PLAYER_TYPE_COMPUTER Then
                     blnComputerTurn = True
                 End If
             End If

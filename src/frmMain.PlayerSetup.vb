@@ -299,49 +299,49 @@ Partial Public Class frmMain
         dr = tblP.Select("CardName='Amy'")
         ' Exactly one of these matches, because the marker shares its Top with just one option.
         ' Only humans store a PlayerName.
-        If PSAmyC.Top = PSAmyX.Top Then dr(0)("Type") = 2
-        If PSAmyNP.Top = PSAmyX.Top Then dr(0)("Type") = 3
+        If PSAmyC.Top = PSAmyX.Top Then dr(0)("Type") = PLAYER_TYPE_COMPUTER
+        If PSAmyNP.Top = PSAmyX.Top Then dr(0)("Type") = PLAYER_TYPE_NOT_PLAYING
         If PSAmyP.Top = PSAmyX.Top Then
-            dr(0)("Type") = 1
+            dr(0)("Type") = PLAYER_TYPE_HUMAN
             dr(0)("PlayerName") = PSAmyT.Text
         End If
 
         dr = tblP.Select("CardName='Georgie'")
-        If PSGeorgieC.Top = PSGeorgieX.Top Then dr(0)("Type") = 2
-        If PSGeorgieNP.Top = PSGeorgieX.Top Then dr(0)("Type") = 3
+        If PSGeorgieC.Top = PSGeorgieX.Top Then dr(0)("Type") = PLAYER_TYPE_COMPUTER
+        If PSGeorgieNP.Top = PSGeorgieX.Top Then dr(0)("Type") = PLAYER_TYPE_NOT_PLAYING
         If PSGeorgieP.Top = PSGeorgieX.Top Then
-            dr(0)("Type") = 1
+            dr(0)("Type") = PLAYER_TYPE_HUMAN
             dr(0)("PlayerName") = PSGeorgieT.Text
         End If
 
         dr = tblP.Select("CardName='Lou'")
-        If PSLouC.Top = PSLouX.Top Then dr(0)("Type") = 2
-        If PSLouNP.Top = PSLouX.Top Then dr(0)("Type") = 3
+        If PSLouC.Top = PSLouX.Top Then dr(0)("Type") = PLAYER_TYPE_COMPUTER
+        If PSLouNP.Top = PSLouX.Top Then dr(0)("Type") = PLAYER_TYPE_NOT_PLAYING
         If PSLouP.Top = PSLouX.Top Then
-            dr(0)("Type") = 1
+            dr(0)("Type") = PLAYER_TYPE_HUMAN
             dr(0)("PlayerName") = PSLouT.Text
         End If
 
         dr = tblP.Select("CardName='Ty'")
-        If PSTyC.Top = PSTyX.Top Then dr(0)("Type") = 2
-        If PSTyNP.Top = PSTyX.Top Then dr(0)("Type") = 3
+        If PSTyC.Top = PSTyX.Top Then dr(0)("Type") = PLAYER_TYPE_COMPUTER
+        If PSTyNP.Top = PSTyX.Top Then dr(0)("Type") = PLAYER_TYPE_NOT_PLAYING
         If PSTyP.Top = PSTyX.Top Then
-            dr(0)("Type") = 1
+            dr(0)("Type") = PLAYER_TYPE_HUMAN
             dr(0)("PlayerName") = PSTyT.Text
         End If
 
         dr = tblP.Select("CardName='Tim'")
-        If PSTimC.Top = PSTimX.Top Then dr(0)("Type") = 2
-        If PSTimNP.Top = PSTimX.Top Then dr(0)("Type") = 3
+        If PSTimC.Top = PSTimX.Top Then dr(0)("Type") = PLAYER_TYPE_COMPUTER
+        If PSTimNP.Top = PSTimX.Top Then dr(0)("Type") = PLAYER_TYPE_NOT_PLAYING
         If PSTimP.Top = PSTimX.Top Then
-            dr(0)("Type") = 1
+            dr(0)("Type") = PLAYER_TYPE_HUMAN
             dr(0)("PlayerName") = PSTimT.Text
         End If
         dr = tblP.Select("CardName='Jack'")
-        If PSJackC.Top = PSJackX.Top Then dr(0)("Type") = 2
-        If PSJackNP.Top = PSJackX.Top Then dr(0)("Type") = 3
+        If PSJackC.Top = PSJackX.Top Then dr(0)("Type") = PLAYER_TYPE_COMPUTER
+        If PSJackNP.Top = PSJackX.Top Then dr(0)("Type") = PLAYER_TYPE_NOT_PLAYING
         If PSJackP.Top = PSJackX.Top Then
-            dr(0)("Type") = 1
+            dr(0)("Type") = PLAYER_TYPE_HUMAN
             dr(0)("PlayerName") = PSJackT.Text
         End If
 
@@ -351,7 +351,7 @@ Partial Public Class frmMain
         ' Sorting by Type puts humans (1) before computers (2). Humans therefore get numbers 1..n,
         ' and since at least one human exists, player 1 is always human. CreateCardSheet relies on
         ' this for the lone player.
-        dr = tblP.Select("Type <> " & 3, "Type, RandomSort")
+        dr = tblP.Select("Type <> " & PLAYER_TYPE_NOT_PLAYING, "Type, RandomSort")
         iNumIn = dr.Length
         For z = 0 To dr.Length - 1
             dr(z)("PlayerNumber") = z + 1
@@ -372,7 +372,7 @@ Partial Public Class frmMain
         'Create tblGuesses, a table for each player to guess the location/person/weapon of each oppsing player exactly once
         tblGuesses.Rows.Clear()
         Dim drG As DataRow
-        dr = tblP.Select("Type <> " & 3)
+        dr = tblP.Select("Type <> " & PLAYER_TYPE_NOT_PLAYING)
         For z = 0 To dr.Length - 1
             For Each drCard As DataRow In tblC.Rows
                 drG = tblGuesses.NewRow
@@ -399,7 +399,7 @@ Partial Public Class frmMain
             CreateCardSheet()
         Else
 
-            dr = tblP.Select("Type = " & 1, "PlayerNumber")
+            dr = tblP.Select("Type = " & PLAYER_TYPE_HUMAN, "PlayerNumber")
             For z = 0 To dr.Length - 1
                 If z = 0 Then
                     MsgBox("Because there are multiple players, the computer will tell each person which cards to take, one at at time.  Only one person should be looking at the screen at a time during this process.  " & dr(z)("PlayerName") & ", make sure nobody else is looking at the screen, and press ""OK"" to continue.", MsgBoxStyle.Information)

@@ -6,7 +6,7 @@ Partial Public Class frmMain
         Dim CardCount As Integer
         ' When more than one player row has Type 1, the card is shown by its CardID instead of its
         ' name. The loop runs to the end, so the last row with a matching name wins.
-        Dim rCardPlayers() As DataRow = tblP.Select("Type=" & 1)
+        Dim rCardPlayers() As DataRow = tblP.Select("Type=" & PLAYER_TYPE_HUMAN)
         If rCardPlayers.Count > 1 Then
             For Each r As DataRow In tblC.Rows
                 If r("CardName") = strCaption Then
