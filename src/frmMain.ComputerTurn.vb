@@ -272,7 +272,7 @@ Partial Public Class frmMain
                         lblComputerMove.Text &= vbCrLf & vbCrLf & "•  " & rowPerson(0)("CardName")
                     End If
                     strGuessPerson = CStr(rowPerson(0)("CardName"))
-                    rowPerson("0")("Guesses") = rowPerson("0")("Guesses") + 1
+                    rowPerson(0)("Guesses") = rowPerson(0)("Guesses") + 1
                 End If
                 intComputerMovePhase = intComputerMovePhase + 1
 
@@ -297,7 +297,7 @@ Partial Public Class frmMain
                         lblComputerMove.Text &= vbCrLf & vbCrLf & "•  " & rowHorse(0)("CardName")
                     End If
                     strGuessHorse = CStr(rowHorse(0)("CardName"))
-                    rowHorse("0")("Guesses") = rowHorse("0")("Guesses") + 1
+                    rowHorse(0)("Guesses") = rowHorse(0)("Guesses") + 1
                 End If
                 intComputerMovePhase = intComputerMovePhase + 1
 

@@ -2,15 +2,7 @@ Option Explicit On
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-    '
-    '
-    '
-    '
-    '
-    '
-    '
     Public Sub GamePlaceClick(ByVal sender As PictureBox, ByVal e As EventArgs)
-        '
         Dim intNewX, intNewY As Integer
         Dim intAbsoluteX, intAbsoluteY As Integer
         Dim rowTarget() As DataRow
@@ -18,14 +10,11 @@ Partial Public Class frmMain
         Dim intIterationY As Integer
         Dim pbMove As PictureBox
         Dim blnCanMove As Boolean
-        '
         If blnPlayerIsMoving = True Or blnGamePlaceClickCalledFromAI = True Then
-            '
             rowTarget = tblP.Select("PlayerNumber = " & intCurrentPlayer)
             ' With no matching row, or with duplicates, the pawn does not move. The commit block
             ' below still runs for a human player.
             If rowTarget.Length = 1 Then
-                '
                 intNewX = CInt(rowTarget(0).Item("X"))
                 intNewY = CInt(rowTarget(0).Item("Y"))
                 If blnPlayerIsMoving = True And blnGamePlaceClickCalledFromAI = False Then
@@ -94,7 +83,6 @@ Partial Public Class frmMain
                     End If
                 End If
 
-                '
                 Select Case sender.Name
                     Case "place_briar_ridge"
                         CHLocationB.Text = LOCATION_BRIAR_RIDGE
@@ -131,7 +119,6 @@ Partial Public Class frmMain
                 ' lookup uses it. strGuessLocation keeps it for the guess that follows.
                 rowTarget(0).Item("Location") = CHLocationB.Text
                 strGuessLocation = CHLocationB.Text
-                '
                 GetFreeSpaceAtLocation(CStr(rowTarget(0).Item("Location")), intIterationX, intIterationY)
                 rowTarget(0).Item("X") = intIterationX
                 rowTarget(0).Item("Y") = intIterationY
@@ -144,11 +131,8 @@ Partial Public Class frmMain
                 ' The 3 pixel offset sets the pawn inside the board cell. 30 steps with a 10 pause
                 ' each keep the move short.
                 MovePawn(pbMove, intAbsoluteX + 3, intAbsoluteY + 3, 30)
-                '
             End If
-            '
             ' Commited to current space
-            '
             If blnPlayerIsMoving = True And blnGamePlaceClickCalledFromAI = False Then
                 blnPlayerIsMoving = False
                 btnDiceRoll.Visible = False
@@ -179,7 +163,6 @@ Partial Public Class frmMain
                     strWarpTarget = LOCATION_HEARTLAND_RANCH_HOUSE
                 End If
             End If
-            '
         End If
         If sender.Name = "place_briar_ridge" Then
             If blnFinalGuess = True Then
@@ -191,12 +174,9 @@ Partial Public Class frmMain
                 MsgBox(rowTarget(2).Item("CardName"))
             End If
         End If
-        '
     End Sub
-    '
     Function CanPlayerMoveToOrFromPlace(ByVal Moves As Integer, ByVal PlayerX As Integer, ByVal PlayerY As Integer, ByVal LocationName As String) As Boolean
         Dim intRiverData As Integer
-        '
         intRiverData = GetRiverData(LocationName, PlayerX, PlayerY)
         ' The function returns False unless the distance fits the roll. For example, a distance of
         ' 5 with a roll of 4 is refused.
@@ -204,16 +184,13 @@ Partial Public Class frmMain
             CanPlayerMoveToOrFromPlace = True
         End If
     End Function
-    '
     Public Sub MovePawn(ByVal Pawn As PictureBox, ByVal intNewX As Integer, ByVal intNewY As Integer, ByVal intJumps As Integer)
-        '
         Dim intJumpSizeX As Decimal
         Dim intJumpSizeY As Decimal
         Dim intIteration As Integer
-        '
         intJumpSizeX = (intNewX - Pawn.Left) / intJumps
         intJumpSizeY = (intNewY - Pawn.Top) / intJumps
-        For intIteration = CInt(1) To intJumps
+        For intIteration = 1 To intJumps
             If intJumpSizeX > 0 Then
                 If Pawn.Left < intNewX Then
                     Pawn.Left += intJumpSizeX
@@ -240,11 +217,8 @@ Partial Public Class frmMain
         Pawn.Left = intNewX
         Pawn.Top = intNewY
         Pawn.Refresh()
-        '
     End Sub
-    '
     Public Sub NextTurn()
-        '
         Dim foundrow() As DataRow
         Dim intAutoincrement As Integer
         Dim blnComputerTurn As Boolean
@@ -259,39 +233,36 @@ Partial Public Class frmMain
         Dim intMoveX As Integer
         Dim intMoveY As Integer
         Dim pbMove As PictureBox
-        '
         blnFoundWarp = False
         strNewLocation = ""
         blnPlayerWarpGuessFlag = False
-        With tblP
-            ' Type 3 rows never get a turn, and neither do players marked out. Sorting by
-            ' PlayerNumber makes row 0 the nearest player after the current one.
-            foundrow = CType(tblP.Select("PlayerNumber>" & intCurrentPlayer & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false", "PlayerNumber"), DataRow())
+        ' Type 3 rows never get a turn, and neither do players marked out. Sorting by
+        ' PlayerNumber makes row 0 the nearest player after the current one.
+        foundrow = tblP.Select("PlayerNumber>" & intCurrentPlayer & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false", "PlayerNumber")
+        If foundrow.Length > 0 Then
+            intAutoincrement = CInt(foundrow(0).Item("PlayerNumber"))
+        End If
+        ' Zero means no higher active player was found, so the turn wraps to the lowest one.
+        ' For example, with active players 1, 2 and 4 and player 4 current, player 1 is next.
+        ' If no other player is active, the current player keeps the turn. This relies on
+        ' player numbers starting at 1.
+        If intAutoincrement = 0 Then
+            foundrow = tblP.Select("PlayerNumber<" & intCurrentPlayer & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false", "PlayerNumber")
             If foundrow.Length > 0 Then
                 intAutoincrement = CInt(foundrow(0).Item("PlayerNumber"))
             End If
-            ' Zero means no higher active player was found, so the turn wraps to the lowest one.
-            ' For example, with active players 1, 2 and 4 and player 4 current, player 1 is next.
-            ' If no other player is active, the current player keeps the turn. This relies on
-            ' player numbers starting at 1.
-            If intAutoincrement = 0 Then
-                foundrow = CType(tblP.Select("PlayerNumber<" & intCurrentPlayer & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false", "PlayerNumber"), DataRow())
-                If foundrow.Length > 0 Then
-                    intAutoincrement = CInt(foundrow(0).Item("PlayerNumber"))
-                End If
+        End If
+        If intAutoincrement > 0 Then
+            intCurrentPlayer = intAutoincrement
+        Else
+        End If
+        foundrow = tblP.Select("PlayerNumber=" & intCurrentPlayer)
+        If foundrow.Length > 0 Then
+            ' Only Type 2 players are driven by the timer. Any other type waits for clicks.
+            If foundrow(0).Item("Type") = PLAYER_TYPE_COMPUTER Then
+                blnComputerTurn = True
             End If
-            If intAutoincrement > 0 Then
-                intCurrentPlayer = intAutoincrement
-            Else
-            End If
-            foundrow = tblP.Select("PlayerNumber=" & intCurrentPlayer)
-            If foundrow.Length > 0 Then
-                ' Only Type 2 players are driven by the timer. Any other type waits for clicks.
-                If foundrow(0).Item("Type") = PLAYER_TYPE_COMPUTER Then
-                    blnComputerTurn = True
-                End If
-            End If
-        End With
+        End If
         Select Case intCurrentPlayer
             Case 1
                 lblPlayerCurrent.Top = lblPlayer1.Top
@@ -413,11 +384,8 @@ Partial Public Class frmMain
             lblDebug.Text = CStr(foundrow.Length)
         Next
 
-        '
     End Sub
-    '
     Function GetCurrentPlayerName() As String
-        '
         Select Case intCurrentPlayer
             Case 1
                 Return lblPlayer1.Text
@@ -436,7 +404,6 @@ Partial Public Class frmMain
                 ' comma.
                 Return ""
         End Select
-        '
     End Function
 
 End Class
