@@ -452,16 +452,16 @@ Partial Public Class frmMain
         AddHandler p.Click, AddressOf GamePlaceClick
         Me.Controls.Add(p)
 
-        Dim lbl3 As New Label
-        lbl3.Width = size * 25 + 10
-        lbl3.Height = size * 25 + 10
-        lbl3.BorderStyle = BorderStyle.FixedSingle
-        lbl3.BackColor = Color.Sienna
-        lbl3.Left = 10
-        lbl3.Top = 10
+        Dim lblBoardFrame As New Label
+        lblBoardFrame.Width = size * 25 + 10
+        lblBoardFrame.Height = size * 25 + 10
+        lblBoardFrame.BorderStyle = BorderStyle.FixedSingle
+        lblBoardFrame.BackColor = Color.Sienna
+        lblBoardFrame.Left = 10
+        lblBoardFrame.Top = 10
         ' Added last, this frame lies behind every square and picture. With size 26 it spans
         ' pixels 10 to 670, while the squares span 11 to 661.
-        Me.Controls.Add(lbl3)
+        Me.Controls.Add(lblBoardFrame)
 
 
     End Sub
@@ -473,7 +473,7 @@ Partial Public Class frmMain
     Public Sub GameLabelClick(sender As Label, e As EventArgs)
         If blnPlayerIsMoving = True Then
             Dim dr() As DataRow
-            Dim RollableDR() As DataRow
+            Dim OccupiedDR() As DataRow
             Dim X As Integer
             Dim Y As Integer
             Dim MoveToX As Integer
@@ -517,8 +517,8 @@ Partial Public Class frmMain
 
                 ' Any row on the target square blocks the move unless its Type is 3, and that
                 ' includes the mover's own row, so clicking one's own square is refused.
-                RollableDR = tblP.Select("X = " & MoveToX & " AND Y = " & MoveToY & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING)
-                If RollableDR.Length > 0 Then
+                OccupiedDR = tblP.Select("X = " & MoveToX & " AND Y = " & MoveToY & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING)
+                If OccupiedDR.Length > 0 Then
                     Beep()
                     Exit Sub
                 End If
@@ -533,8 +533,8 @@ Partial Public Class frmMain
                 Dim p As PictureBox = Me.Controls("Pawn" & dr(0)("CardName"))
 
                 ' The pawn is drawn 3 px inside the square's top-left corner.
-                Const PIXEL_CC As Integer = 3
-                MovePawn(p, sender.Left + PIXEL_CC, sender.Top + PIXEL_CC, 10)
+                Const PAWN_OFFSET As Integer = 3
+                MovePawn(p, sender.Left + PAWN_OFFSET, sender.Top + PAWN_OFFSET, 10)
             End If
 
             blnPlayerIsMoving = False

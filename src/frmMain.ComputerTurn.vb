@@ -8,9 +8,9 @@ Partial Public Class frmMain
 #Region "Timer And Animations"
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        Dim p As Integer        'pixel x
-        Dim q As Integer        'pixel y
-        Dim r As Integer
+        Dim intLeft As Integer        'pixel x
+        Dim intTop As Integer        'pixel y
+        Dim intRiver As Integer
 
         Dim intDirection As Integer
         Dim intX As Integer
@@ -27,9 +27,9 @@ Partial Public Class frmMain
 
         Dim k As Integer
         Dim cg As Label
-        Dim row2() As DataRow
+        Dim rowOthers() As DataRow
         Dim drP As DataRow
-        Dim strTempGuess As String
+        Dim strShownCard As String
 
 
         Select Case intComputerMovePhase
@@ -125,7 +125,7 @@ Partial Public Class frmMain
                         Return
                     End If
 
-                    r = GetRiverData(CStr(row(0)("Target")), intX, intY)
+                    intRiver = GetRiverData(CStr(row(0)("Target")), intX, intY)
 
                     ' Checks the free neighbours in the order up, right, down, left. A neighbour
                     ' replaces the current pick only if its river value is strictly lower, so on a
@@ -133,8 +133,8 @@ Partial Public Class frmMain
                     ' 0 and the pawn does not move.
                     If intY > 1 Then
                         If IsPlayerAtLocation(intX, intY - 1) = False Then
-                            If GetRiverData(CStr(row(0)("Target")), intX, intY - 1) < r Then
-                                r = GetRiverData(CStr(row(0)("Target")), intX, intY - 1)
+                            If GetRiverData(CStr(row(0)("Target")), intX, intY - 1) < intRiver Then
+                                intRiver = GetRiverData(CStr(row(0)("Target")), intX, intY - 1)
                                 intDirection = 1
                             End If
                         End If
@@ -144,8 +144,8 @@ Partial Public Class frmMain
                     ' on the board.
                     If intX < 25 Then
                         If IsPlayerAtLocation(intX + 1, intY) = False Then
-                            If GetRiverData(CStr(row(0)("Target")), intX + 1, intY) < r Then
-                                r = GetRiverData(CStr(row(0)("Target")), intX + 1, intY)
+                            If GetRiverData(CStr(row(0)("Target")), intX + 1, intY) < intRiver Then
+                                intRiver = GetRiverData(CStr(row(0)("Target")), intX + 1, intY)
                                 intDirection = 2
                             End If
                         End If
@@ -153,8 +153,8 @@ Partial Public Class frmMain
 
                     If intY < 25 Then
                         If IsPlayerAtLocation(intX, intY + 1) = False Then
-                            If GetRiverData(CStr(row(0)("Target")), intX, intY + 1) < r Then
-                                r = GetRiverData(CStr(row(0)("Target")), intX, intY + 1)
+                            If GetRiverData(CStr(row(0)("Target")), intX, intY + 1) < intRiver Then
+                                intRiver = GetRiverData(CStr(row(0)("Target")), intX, intY + 1)
                                 intDirection = 3
                             End If
                         End If
@@ -162,8 +162,8 @@ Partial Public Class frmMain
 
                     If intX > 1 Then
                         If IsPlayerAtLocation(intX - 1, intY) = False Then
-                            If GetRiverData(CStr(row(0)("Target")), intX - 1, intY) < r Then
-                                r = GetRiverData(CStr(row(0)("Target")), intX - 1, intY)
+                            If GetRiverData(CStr(row(0)("Target")), intX - 1, intY) < intRiver Then
+                                intRiver = GetRiverData(CStr(row(0)("Target")), intX - 1, intY)
                                 intDirection = 4
                             End If
                         End If
@@ -198,11 +198,11 @@ Partial Public Class frmMain
                         row(0)("X") = intX
                         row(0)("Y") = intY
 
-                        p = Me.Controls("BOARD_X" & intX & "_Y" & intY).Left
-                        q = Me.Controls("BOARD_X" & intX & "_Y" & intY).Top
+                        intLeft = Me.Controls("BOARD_X" & intX & "_Y" & intY).Left
+                        intTop = Me.Controls("BOARD_X" & intX & "_Y" & intY).Top
 
                         ' The +3 offsets the pawn inside the board square.
-                        MovePawn(pic, p + 3, q + 3, 10)
+                        MovePawn(pic, intLeft + 3, intTop + 3, 10)
 
                     End If
 
@@ -221,9 +221,9 @@ Partial Public Class frmMain
                     intMoveOutOfLocationX = 0
                     intMoveOutOfLocationY = 0
 
-                    p = Me.Controls("BOARD_X" & intX & "_Y" & intY).Left
-                    q = Me.Controls("BOARD_X" & intX & "_Y" & intY).Top
-                    MovePawn(pic, p + 3, q + 3, 30)
+                    intLeft = Me.Controls("BOARD_X" & intX & "_Y" & intY).Left
+                    intTop = Me.Controls("BOARD_X" & intX & "_Y" & intY).Top
+                    MovePawn(pic, intLeft + 3, intTop + 3, 30)
 
                 End If
 
@@ -333,8 +333,8 @@ Partial Public Class frmMain
                 Timer1.Enabled = False
                 ' Only players whose Type is not 3, in player-number order. Index j maps to
                 ' CG1..CG5, so at most five others fit.
-                row2 = tblP.Select("Type <> " & PLAYER_TYPE_NOT_PLAYING & " AND PlayerNumber <> " & intCurrentPlayer, "PlayerNumber")
-                For j = 0 To row2.Length - 1
+                rowOthers = tblP.Select("Type <> " & PLAYER_TYPE_NOT_PLAYING & " AND PlayerNumber <> " & intCurrentPlayer, "PlayerNumber")
+                For j = 0 To rowOthers.Length - 1
 
                     Select Case j
                         Case 0
@@ -351,13 +351,13 @@ Partial Public Class frmMain
                             cg = CG5
                     End Select
 
-                    If row2(j)("Type") = PLAYER_TYPE_HUMAN Then
-                        lblPersonShowCard.Text = "Player " & row2(j)("PlayerNumber") & ", do you have a card to show?"
+                    If rowOthers(j)("Type") = PLAYER_TYPE_HUMAN Then
+                        lblPersonShowCard.Text = "Player " & rowOthers(j)("PlayerNumber") & ", do you have a card to show?"
 
                         lblPersonShowCard.Visible = True
 
 
-                        rowPlayerCard = tblC.Select("PlayerNumber=" & row2(j)("PlayerNumber"))
+                        rowPlayerCard = tblC.Select("PlayerNumber=" & rowOthers(j)("PlayerNumber"))
                         ' The outer k loop passes matches to SetShowCardText in person, horse,
                         ' location order, whatever the order of the cards in the table.
                         For k = 1 To 3
@@ -402,9 +402,9 @@ Partial Public Class frmMain
                         ShowCard3.Text = "-"
 
                         If strShowCardName = "None to show" Then
-                            cg.Text = "Player " & row2(j)("PlayerNumber") & " did not show a card."
+                            cg.Text = "Player " & rowOthers(j)("PlayerNumber") & " did not show a card."
                         Else
-                            cg.Text = "Player " & row2(j)("PlayerNumber") & " showed a card."
+                            cg.Text = "Player " & rowOthers(j)("PlayerNumber") & " showed a card."
                             For Each drP In tblGuesses.Rows
                                 If drP("PlayerNumber") = intCurrentPlayer Then
                                     ' The choice may come back as either the card name or its
@@ -419,7 +419,7 @@ Partial Public Class frmMain
                         cg.Visible = True
                     End If
 
-                    If row2(j)("Type") = PLAYER_TYPE_COMPUTER Then
+                    If rowOthers(j)("Type") = PLAYER_TYPE_COMPUTER Then
                         ' Shows the earlier result labels before the pause, so previous answers
                         ' are visible while this player "thinks".
                         If (j > 0) And (CG1.Visible = False) Then CG1.Visible = True
@@ -429,24 +429,24 @@ Partial Public Class frmMain
 
                         GamePause(750)
 
-                        strTempGuess = ""
-                        rowPlayerCard = tblC.Select("PlayerNumber=" & row2(j)("PlayerNumber"))
+                        strShownCard = ""
+                        rowPlayerCard = tblC.Select("PlayerNumber=" & rowOthers(j)("PlayerNumber"))
                         For i = 0 To rowPlayerCard.Length - 1
                             ' Later matches overwrite earlier ones, so a computer player shows the
                             ' person first, then the location, then the horse. Only one card is
                             ' marked as a hit.
-                            If rowPlayerCard(i)("CardName") = strGuessHorse Then strTempGuess = strGuessHorse
-                            If rowPlayerCard(i)("CardName") = strGuessLocation Then strTempGuess = strGuessLocation
-                            If rowPlayerCard(i)("CardName") = strGuessPerson Then strTempGuess = strGuessPerson
+                            If rowPlayerCard(i)("CardName") = strGuessHorse Then strShownCard = strGuessHorse
+                            If rowPlayerCard(i)("CardName") = strGuessLocation Then strShownCard = strGuessLocation
+                            If rowPlayerCard(i)("CardName") = strGuessPerson Then strShownCard = strGuessPerson
                         Next
 
-                        If strTempGuess = "" Then
-                            cg.Text = "Player " & row2(j)("PlayerNumber") & " did not show a card."
+                        If strShownCard = "" Then
+                            cg.Text = "Player " & rowOthers(j)("PlayerNumber") & " did not show a card."
                         Else
-                            cg.Text = "Player " & row2(j)("PlayerNumber") & " showed a card."
+                            cg.Text = "Player " & rowOthers(j)("PlayerNumber") & " showed a card."
                             For Each drP In tblGuesses.Rows
                                 If drP("PlayerNumber") = intCurrentPlayer Then
-                                    If drP("CardName") = strTempGuess Then
+                                    If drP("CardName") = strShownCard Then
                                         drP("Hit") = "Y"
                                     End If
                                 End If

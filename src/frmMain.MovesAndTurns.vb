@@ -3,11 +3,11 @@ Option Explicit On
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
     Public Sub GamePlaceClick(ByVal sender As PictureBox, ByVal e As EventArgs)
-        Dim intNewX, intNewY As Integer
+        Dim intPlayerX, intPlayerY As Integer
         Dim intAbsoluteX, intAbsoluteY As Integer
         Dim rowTarget() As DataRow
-        Dim intIterationX As Integer
-        Dim intIterationY As Integer
+        Dim intFreeX As Integer
+        Dim intFreeY As Integer
         Dim pbMove As PictureBox
         Dim blnCanMove As Boolean
         If blnPlayerIsMoving = True Or blnGamePlaceClickCalledFromAI = True Then
@@ -15,13 +15,13 @@ Partial Public Class frmMain
             ' With no matching row, or with duplicates, the pawn does not move. The commit block
             ' below still runs for a human player.
             If rowTarget.Length = 1 Then
-                intNewX = CInt(rowTarget(0).Item("X"))
-                intNewY = CInt(rowTarget(0).Item("Y"))
+                intPlayerX = CInt(rowTarget(0).Item("X"))
+                intPlayerY = CInt(rowTarget(0).Item("Y"))
                 If blnPlayerIsMoving = True And blnGamePlaceClickCalledFromAI = False Then
                     If rowTarget(0).Item("Location") = LOCATION_GAME_BOARD Then
                         ' On the open board the target must be within the rolled number of spaces.
                         ' The distance is measured from the pawn's current cell.
-                        If CanPlayerMoveToOrFromPlace(intPlayerDiceRoll, intNewX, intNewY, sender.Name) = False Then
+                        If CanPlayerMoveToOrFromPlace(intPlayerDiceRoll, intPlayerX, intPlayerY, sender.Name) = False Then
                             Beep()
                             Exit Sub
                         End If
@@ -119,13 +119,13 @@ Partial Public Class frmMain
                 ' lookup uses it. strGuessLocation keeps it for the guess that follows.
                 rowTarget(0).Item("Location") = CHLocationB.Text
                 strGuessLocation = CHLocationB.Text
-                GetFreeSpaceAtLocation(CStr(rowTarget(0).Item("Location")), intIterationX, intIterationY)
-                rowTarget(0).Item("X") = intIterationX
-                rowTarget(0).Item("Y") = intIterationY
+                GetFreeSpaceAtLocation(CStr(rowTarget(0).Item("Location")), intFreeX, intFreeY)
+                rowTarget(0).Item("X") = intFreeX
+                rowTarget(0).Item("Y") = intFreeY
                 ' A board cell control named BOARD_X{x}_Y{y} must exist for every free space
                 ' returned.
-                intAbsoluteX = Me.Controls("BOARD_X" & intIterationX & "_Y" & intIterationY).Left
-                intAbsoluteY = Me.Controls("BOARD_X" & intIterationX & "_Y" & intIterationY).Top
+                intAbsoluteX = Me.Controls("BOARD_X" & intFreeX & "_Y" & intFreeY).Left
+                intAbsoluteY = Me.Controls("BOARD_X" & intFreeX & "_Y" & intFreeY).Top
                 ' The pawn control is found by the player's CardName, so the two names must match.
                 pbMove = CType(Me.Controls("Pawn" & rowTarget(0).Item("CardName")), PictureBox)
                 ' The 3 pixel offset sets the pawn inside the board cell. 30 steps with a 10 pause
@@ -220,12 +220,12 @@ Partial Public Class frmMain
     End Sub
     Public Sub NextTurn()
         Dim foundrow() As DataRow
-        Dim intAutoincrement As Integer
+        Dim intNextPlayer As Integer
         Dim blnComputerTurn As Boolean
         Dim lblDebug As Label
         Dim blnFoundWarp As Boolean
         Dim strNewLocation As String
-        Dim intWarpTargetLocationOverall As Integer
+        Dim intUnhitLocations As Integer
         Dim blnWarpTargetMet As Boolean
         Dim rowTargetC() As DataRow
         Dim intIterationA As Integer
@@ -240,20 +240,20 @@ Partial Public Class frmMain
         ' PlayerNumber makes row 0 the nearest player after the current one.
         foundrow = tblP.Select("PlayerNumber>" & intCurrentPlayer & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false", "PlayerNumber")
         If foundrow.Length > 0 Then
-            intAutoincrement = CInt(foundrow(0).Item("PlayerNumber"))
+            intNextPlayer = CInt(foundrow(0).Item("PlayerNumber"))
         End If
         ' Zero means no higher active player was found, so the turn wraps to the lowest one.
         ' For example, with active players 1, 2 and 4 and player 4 current, player 1 is next.
         ' If no other player is active, the current player keeps the turn. This relies on
         ' player numbers starting at 1.
-        If intAutoincrement = 0 Then
+        If intNextPlayer = 0 Then
             foundrow = tblP.Select("PlayerNumber<" & intCurrentPlayer & " AND Type <> " & PLAYER_TYPE_NOT_PLAYING & " and PlayerIsOut=false", "PlayerNumber")
             If foundrow.Length > 0 Then
-                intAutoincrement = CInt(foundrow(0).Item("PlayerNumber"))
+                intNextPlayer = CInt(foundrow(0).Item("PlayerNumber"))
             End If
         End If
-        If intAutoincrement > 0 Then
-            intCurrentPlayer = intAutoincrement
+        If intNextPlayer > 0 Then
+            intCurrentPlayer = intNextPlayer
         Else
         End If
         foundrow = tblP.Select("PlayerNumber=" & intCurrentPlayer)
@@ -296,7 +296,7 @@ Partial Public Class frmMain
             If strNewLocation <> "" Then
                 rowTargetC = tblGuesses.Select("PlayerNumber=" & intCurrentPlayer & " AND Type = 'L' and Hit = 'N'")
                 For intIterationA = 0 To rowTargetC.Length - 1
-                    intWarpTargetLocationOverall = intWarpTargetLocationOverall + 1
+                    intUnhitLocations = intUnhitLocations + 1
                     If rowTargetC(intIterationA).Item("CardName") = strNewLocation And rowTargetC(intIterationA).Item("Hit") = "N" Then
                         blnWarpTargetMet = True
                     End If
@@ -305,7 +305,7 @@ Partial Public Class frmMain
                 ' still unhit and the passage's far end is one of them. For example, at Briar
                 ' Ridge with three unhit locations including the Ranch House, it warps. If the
                 ' Ranch House is the only one left, it rolls instead.
-                If intWarpTargetLocationOverall > 1 And blnWarpTargetMet = True Then
+                If intUnhitLocations > 1 And blnWarpTargetMet = True Then
                     blnFoundWarp = True
                 End If
             End If

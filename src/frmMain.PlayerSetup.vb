@@ -432,51 +432,51 @@ Partial Public Class frmMain
     ''' </summary>
     Sub CreateCardSheet()
         Dim iHorse, iLocation, iPerson As Integer
-        Dim y As New System.Windows.Forms.Panel
+        Dim pnlCardSheet As New System.Windows.Forms.Panel
         ' These fonts reuse CHTy's font family at size 12.
         Dim fnt As System.Drawing.Font = New System.Drawing.Font(CHTy.Font.FontFamily, 12)
         Dim fntBold As System.Drawing.Font = New System.Drawing.Font(CHTy.Font.FontFamily, 12, FontStyle.Bold)
-        y.Left = 30
-        y.Width = 500
-        y.Height = 300
-        y.Top = 30
-        y.BackColor = System.Drawing.Color.LightSteelBlue
-        y.BorderStyle = BorderStyle.FixedSingle
-        y.Name = "pnlCardSheet"
-        Me.Controls.Add(y)
+        pnlCardSheet.Left = 30
+        pnlCardSheet.Width = 500
+        pnlCardSheet.Height = 300
+        pnlCardSheet.Top = 30
+        pnlCardSheet.BackColor = System.Drawing.Color.LightSteelBlue
+        pnlCardSheet.BorderStyle = BorderStyle.FixedSingle
+        pnlCardSheet.Name = "pnlCardSheet"
+        Me.Controls.Add(pnlCardSheet)
 
-        Dim x As System.Windows.Forms.Label
+        Dim lbl As System.Windows.Forms.Label
         Dim dr() As DataRow
         Dim a, b As Integer
 
-        x = New System.Windows.Forms.Label
-        x.Text = "Close"
-        x.Top = 20
-        x.Left = y.Width - x.Width + 20
-        x.Font = fntBold
-        x.ForeColor = Color.Gray
-        x.Name = "lblCardSheetClose"
+        lbl = New System.Windows.Forms.Label
+        lbl.Text = "Close"
+        lbl.Top = 20
+        lbl.Left = pnlCardSheet.Width - lbl.Width + 20
+        lbl.Font = fntBold
+        lbl.ForeColor = Color.Gray
+        lbl.Name = "lblCardSheetClose"
         ' The Close label is created hidden.
-        x.Visible = False
-        AddHandler x.Click, AddressOf CloseCardSheet
+        lbl.Visible = False
+        AddHandler lbl.Click, AddressOf CloseCardSheet
 
-        y.Controls.Add(x)
+        pnlCardSheet.Controls.Add(lbl)
 
-        x = New System.Windows.Forms.Label
+        lbl = New System.Windows.Forms.Label
         dr = tblP.Select("PlayerNumber=1")
-        x.Text = dr(0)("PlayerName") & ", here is your cardsheet.  You have been dealt "
+        lbl.Text = dr(0)("PlayerName") & ", here is your cardsheet.  You have been dealt "
         dr = tblC.Select("PlayerNumber=1")
-        x.Text = x.Text & dr.Length & " cards, which are written in blue, and have been marked.  During the game, to access your cardsheet, press the ""View Card Sheet"" button in the top right-hand corner of the screen."
-        x.Top = 20
-        x.Left = 20
-        x.Width = y.Width - 40
-        x.TextAlign = ContentAlignment.MiddleCenter
-        x.AutoSize = False
+        lbl.Text = lbl.Text & dr.Length & " cards, which are written in blue, and have been marked.  During the game, to access your cardsheet, press the ""View Card Sheet"" button in the top right-hand corner of the screen."
+        lbl.Top = 20
+        lbl.Left = 20
+        lbl.Width = pnlCardSheet.Width - 40
+        lbl.TextAlign = ContentAlignment.MiddleCenter
+        lbl.AutoSize = False
 
-        x.Font = fnt
-        x.Height = 75
-        x.Name = "lblCardSheetTitle"
-        y.Controls.Add(x)
+        lbl.Font = fnt
+        lbl.Height = 75
+        lbl.Name = "lblCardSheetTitle"
+        pnlCardSheet.Controls.Add(lbl)
 
         Dim iVert As Integer = 60
         ' Panel height grows with the rows. On a tall form with 6 cards per type: 60 + 3*30 +
@@ -506,51 +506,51 @@ Partial Public Class frmMain
                 End If
 
                 If b = 0 Then
-                    x = New System.Windows.Forms.Label
-                    x.Top = iVert
-                    x.Left = 25
-                    x.Text = dr(b)("CardName")
+                    lbl = New System.Windows.Forms.Label
+                    lbl.Top = iVert
+                    lbl.Left = 25
+                    lbl.Text = dr(b)("CardName")
                     Select Case a
                         Case 1
-                            x.Text = "People:"
+                            lbl.Text = "People:"
                         Case 2
-                            x.Text = "Horses:"
+                            lbl.Text = "Horses:"
                         Case 3
-                            x.Text = "Locations:"
+                            lbl.Text = "Locations:"
                     End Select
-                    x.Width = 100
-                    x.ForeColor = System.Drawing.Color.Black
-                    x.Font = fntBold
-                    y.Controls.Add(x)
+                    lbl.Width = 100
+                    lbl.ForeColor = System.Drawing.Color.Black
+                    lbl.Font = fntBold
+                    pnlCardSheet.Controls.Add(lbl)
                 End If
 
-                x = New System.Windows.Forms.Label
-                x.Top = iVert
-                x.Left = 160
-                x.Text = dr(b)("CardName")
-                x.Width = 300
+                lbl = New System.Windows.Forms.Label
+                lbl.Top = iVert
+                lbl.Left = 160
+                lbl.Text = dr(b)("CardName")
+                lbl.Width = 300
                 If dr(b)("PlayerNumber") = 1 Then
-                    x.ForeColor = System.Drawing.Color.Blue
-                    x.Font = fntBold
+                    lbl.ForeColor = System.Drawing.Color.Blue
+                    lbl.Font = fntBold
                 Else
-                    x.ForeColor = System.Drawing.Color.Black
-                    x.Font = fnt
+                    lbl.ForeColor = System.Drawing.Color.Black
+                    lbl.Font = fnt
                 End If
                 ' Card labels are numbered per type in name order (lblCardSheetH1, H2, ...).
                 ' Checkboxes are named by CardID instead.
                 Select Case dr(b)("Type")
                     Case "H"
                         iHorse = iHorse + 1
-                        x.Name = "lblCardSheetH" & iHorse
+                        lbl.Name = "lblCardSheetH" & iHorse
                     Case "L"
                         iLocation = iLocation + 1
-                        x.Name = "lblCardSheetL" & iLocation
+                        lbl.Name = "lblCardSheetL" & iLocation
                     Case "P"
                         iPerson = iPerson + 1
-                        x.Name = "lblCardSheetP" & iPerson
+                        lbl.Name = "lblCardSheetP" & iPerson
                 End Select
-                AddHandler x.Click, AddressOf CardSheetClickOnCardName
-                y.Controls.Add(x)
+                AddHandler lbl.Click, AddressOf CardSheetClickOnCardName
+                pnlCardSheet.Controls.Add(lbl)
 
                 Dim chk As New System.Windows.Forms.CheckBox
                 chk.Name = "chkCardSheet" & dr(b)("CardID")
@@ -561,19 +561,19 @@ Partial Public Class frmMain
                 End If
                 chk.Top = iVert
                 chk.Left = 130
-                y.Controls.Add(chk)
+                pnlCardSheet.Controls.Add(chk)
 
             Next
         Next
 
-        y.Height = iVert + 30
-        y.BringToFront()
+        pnlCardSheet.Height = iVert + 30
+        pnlCardSheet.BringToFront()
 
         Dim iWidth As Integer
         ' This centres the start message in the space right of the panel.
-        iWidth = Me.Width - y.Left - y.Width - lblOnePlayerGameStart.Width
+        iWidth = Me.Width - pnlCardSheet.Left - pnlCardSheet.Width - lblOnePlayerGameStart.Width
         iWidth = iWidth / 2
-        lblOnePlayerGameStart.Left = y.Left + y.Width + iWidth
+        lblOnePlayerGameStart.Left = pnlCardSheet.Left + pnlCardSheet.Width + iWidth
         lblOnePlayerGameStart.Top = 300
         lblOnePlayerGameStart.Visible = True
 

@@ -3,11 +3,11 @@ Partial Public Class frmMain
 
     Sub SetShowCardText(ByVal strCaption As String)
         ' Finds the first open label, and sets the label's text to the passed parameter, strCaption
-        Dim CardCount As Integer
+        Dim intShowCardNumber As Integer
         ' When more than one player row has Type 1, the card is shown by its CardID instead of its
         ' name. The loop runs to the end, so the last row with a matching name wins.
-        Dim rCardPlayers() As DataRow = tblP.Select("Type=" & PLAYER_TYPE_HUMAN)
-        If rCardPlayers.Count > 1 Then
+        Dim rHumanPlayers() As DataRow = tblP.Select("Type=" & PLAYER_TYPE_HUMAN)
+        If rHumanPlayers.Count > 1 Then
             For Each r As DataRow In tblC.Rows
                 If r("CardName") = strCaption Then
                     strCaption = r("CardID")
@@ -15,17 +15,17 @@ Partial Public Class frmMain
             Next
         End If
         ' The checks run from 3 down to 1 so that the lowest-numbered hidden label is the one
-        ' used. If all three are visible, CardCount stays 0 and nothing is shown.
+        ' used. If all three are visible, intShowCardNumber stays 0 and nothing is shown.
         If ShowCard3.Visible = False Then
-            CardCount = 3
+            intShowCardNumber = 3
         End If
         If ShowCard2.Visible = False Then
-            CardCount = 2
+            intShowCardNumber = 2
         End If
         If ShowCard1.Visible = False Then
-            CardCount = 1
+            intShowCardNumber = 1
         End If
-        Select Case CardCount
+        Select Case intShowCardNumber
             Case 1
                 ShowCard1.Text = strCaption
                 ShowCard1.Visible = True

@@ -22,9 +22,9 @@ Partial Public Class frmMain
         Dim intLeft As Integer = Me.Controls("BOARD_X" & i & "_Y" & j).Left
         Dim intTop As Integer = Me.Controls("BOARD_X" & i & "_Y" & j).Top
         ' Each pawn control is named "Pawn" followed by the player's CardName.
-        Dim aryPawn As PictureBox = Me.Controls.Item("Pawn" & aryPlayer(0).Item("CardName"))
+        Dim pbPawn As PictureBox = Me.Controls.Item("Pawn" & aryPlayer(0).Item("CardName"))
         ' The 3-pixel offset places the pawn just inside the square's top-left corner.
-        MovePawn(aryPawn, intLeft + 3, intTop + 3, 100)
+        MovePawn(pbPawn, intLeft + 3, intTop + 3, 100)
 
         ' A later guess is made at the place just warped to.
         strGuessLocation = strWarpTarget
@@ -44,9 +44,9 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Names must match the LOCATION_ constants exactly; any other name returns an empty string.
     ''' </summary>
-    Public Function ConvertLocationNameToPlaceString(ByVal strLocactionName As String) As String
+    Public Function ConvertLocationNameToPlaceString(ByVal strLocationName As String) As String
         Dim strPlaceString As String = ""
-        Select Case strLocactionName
+        Select Case strLocationName
             Case LOCATION_BRIAR_RIDGE
                 strPlaceString = "place_briar_ridge"
             Case LOCATION_HEARTLAND_RANCH_HOUSE
