@@ -1,15 +1,7 @@
-Imports System.Data.OleDb 'Database connectivity
-Imports System.IO 'File access
 Imports System.Media 'Sound
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-
-#Region "Constant Definitions"
-
-#End Region
-
-#Region "Variable Declarations"
 
     Public Sub DebugShowCardSheet(strPlayerName As String, intPlayerNumber As Integer)
 
@@ -120,7 +112,7 @@ Partial Public Class frmMain
 
     Public Sub ROLL_DICE()
 
-        Dim intDiceRoll As Integer
+        Dim intDiceFrame As Integer
 
         ' picDice is made visible before the animation, and GamePause pumps events. A second click
         ' during the roll therefore finds it visible and does nothing. This method never hides it
@@ -143,32 +135,32 @@ Partial Public Class frmMain
             btnDiceRoll.Text = "Rolling the Dice..."
 
             'Roll the dice
-            If intPlayerDiceRoll = 6 Then intDiceRoll = 1
-            If intPlayerDiceRoll = 5 Then intDiceRoll = 7
-            If intPlayerDiceRoll = 1 Then intDiceRoll = 5
-            If intPlayerDiceRoll = 2 Then intDiceRoll = 21
-            If intPlayerDiceRoll = 3 Then intDiceRoll = 27
-            If intPlayerDiceRoll = 4 Then intDiceRoll = 23
+            If intPlayerDiceRoll = 6 Then intDiceFrame = 1
+            If intPlayerDiceRoll = 5 Then intDiceFrame = 7
+            If intPlayerDiceRoll = 1 Then intDiceFrame = 5
+            If intPlayerDiceRoll = 2 Then intDiceFrame = 21
+            If intPlayerDiceRoll = 3 Then intDiceFrame = 27
+            If intPlayerDiceRoll = 4 Then intDiceFrame = 23
 
             ' Position is kept as a Decimal so the fractional step is not rounded away each time.
             ' After 24 steps the dice ends at btnDiceRoll.Left.
             Dim decCurrentPosition As Decimal = picDice.Left
             Dim decMovement As Decimal = picDice.Left - btnDiceRoll.Left
             decMovement = decMovement / 24
-            Dim intPauseMax As Integer
+            Dim intStep As Integer
 
             ' Changing the 24 steps or the length of either frame cycle breaks the match between
             ' the final image and intPlayerDiceRoll.
-            For intPauseMax = 1 To 24
-                intDiceRoll = intDiceRoll + 1
-                If intDiceRoll = 9 Then intDiceRoll = 1 'wrap if necessary
-                If intDiceRoll = 29 Then intDiceRoll = 21 'wrap if necessary
-                picDice.Image = GetDiceImage(intDiceRoll) 'update the picture 
+            For intStep = 1 To 24
+                intDiceFrame = intDiceFrame + 1
+                If intDiceFrame = 9 Then intDiceFrame = 1 'wrap if necessary
+                If intDiceFrame = 29 Then intDiceFrame = 21 'wrap if necessary
+                picDice.Image = GetDiceImage(intDiceFrame) 'update the picture 
                 decCurrentPosition = decCurrentPosition - decMovement 'shift left
                 picDice.Left = decCurrentPosition
                 ' The pause grows by 7 ms each step (7, 14 ... 168 ms), about 2.1 seconds in
                 ' total, so the dice slows as it nears the button.
-                GamePause(intPauseMax * 7)
+                GamePause(intStep * 7)
             Next
 
             ' Singular wording for a roll of 1, plural otherwise.
@@ -512,9 +504,9 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Sub GamePause(intMilloseconds As Integer)
+    Public Sub GamePause(intMilliseconds As Integer)
 
-        Dim tmePause As Date = Date.Now.AddMilliseconds(intMilloseconds)
+        Dim tmePause As Date = Date.Now.AddMilliseconds(intMilliseconds)
         ' This busy wait lets the form keep painting and handling clicks during the pause, so
         ' event handlers can run again before it returns.
         Do Until tmePause < Date.Now
@@ -575,7 +567,5 @@ Partial Public Class frmMain
         End If
 
     End Function
-
-#End Region
 
 End Class

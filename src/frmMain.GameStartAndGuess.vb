@@ -367,8 +367,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         lblContinue.Visible = False
-        Dim dtrow() As DataRow = tblP.Select("Type=" & PLAYER_TYPE_HUMAN)
-        Dim intHumanPlayers As Integer = dtrow.Length
+        Dim intHumanPlayers As Integer = tblP.Select("Type=" & PLAYER_TYPE_HUMAN).Length
         Dim curDataRows() As DataRow
         Dim curDataRow As DataRow
         Dim lblDisplay As Label
